@@ -61,6 +61,7 @@ namespace ValvaBex._0
 			this.Button13 = new System.Windows.Forms.Button();
 			this.Button12 = new System.Windows.Forms.Button();
 			this.PrintDialog1 = new System.Windows.Forms.PrintDialog();
+			this.Label1 = new System.Windows.Forms.Label();
 			this.ContextMenuStrip1.SuspendLayout();
 			this.Panel1.SuspendLayout();
 			this.SuspendLayout();
@@ -249,6 +250,7 @@ namespace ValvaBex._0
 			this.ComboBox2.Size = new System.Drawing.Size(222, 21);
 			this.ComboBox2.TabIndex = 13;
 			this.Panel1.BackColor = System.Drawing.Color.Gray;
+			this.Panel1.Controls.Add(this.Label1);
 			this.Panel1.Controls.Add(this.Button8);
 			this.Panel1.Controls.Add(this.Button11);
 			this.Panel1.Controls.Add(this.Button10);
@@ -307,6 +309,12 @@ namespace ValvaBex._0
 			this.Button12.Text = "Google It!";
 			this.Button12.UseVisualStyleBackColor = true;
 			this.PrintDialog1.UseEXDialog = true;
+			this.Label1.AutoSize = true;
+			this.Label1.BackColor = System.Drawing.Color.Transparent;
+			this.Label1.Location = new System.Drawing.Point(58, 73);
+			this.Label1.Name = "Label1";
+			this.Label1.Size = new System.Drawing.Size(0, 13);
+			this.Label1.TabIndex = 18;
 			this.AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
 			this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
 			this.ClientSize = new System.Drawing.Size(784, 514);
@@ -801,5 +809,18 @@ namespace ValvaBex._0
 			}
 		}
 		private System.Windows.Forms.PrintDialog _PrintDialog1;
+		
+		internal virtual System.Windows.Forms.Label Label1 {
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			get {
+				return _Label1;
+			}
+			
+			[MethodImpl(MethodImplOptions.Synchronized)]
+			set {
+				_Label1 = value;
+			}
+		}
+		private System.Windows.Forms.Label _Label1;
 	}
 }

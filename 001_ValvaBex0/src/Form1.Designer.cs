@@ -759,7 +759,14 @@ namespace ValvaBex._0
 			
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set {
+				EventHandler EventHandler = new EventHandler(this.Button6_Click);
+				if (_OpenLinkInNewTabToolStripMenuItem != null) {
+					_OpenLinkInNewTabToolStripMenuItem.Click -= EventHandler;
+				}
 				_OpenLinkInNewTabToolStripMenuItem = value;
+				if (_OpenLinkInNewTabToolStripMenuItem != null) {
+					_OpenLinkInNewTabToolStripMenuItem.Click += EventHandler;
+				}
 			}
 		}
 		private System.Windows.Forms.ToolStripMenuItem _OpenLinkInNewTabToolStripMenuItem;
@@ -772,7 +779,14 @@ namespace ValvaBex._0
 			
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set {
+				EventHandler EventHandler = new EventHandler(this.Button7_Click);
+				if (_DeleteTabToolStripMenuItem != null) {
+					_DeleteTabToolStripMenuItem.Click -= EventHandler;
+				}
 				_DeleteTabToolStripMenuItem = value;
+				if (_DeleteTabToolStripMenuItem != null) {
+					_DeleteTabToolStripMenuItem.Click += EventHandler;
+				}
 			}
 		}
 		private System.Windows.Forms.ToolStripMenuItem _DeleteTabToolStripMenuItem;

@@ -83,6 +83,7 @@ namespace ValvaBex._0
 			TabControl1.SelectedTab.Controls.Add(wbBrowser);
 			wbBrowser.ProgressChanged += new System.Windows.Forms.WebBrowserProgressChangedEventHandler(Loading);
 			wbBrowser.DocumentCompleted += new System.Windows.Forms.WebBrowserDocumentCompletedEventHandler(Done);
+			wbBrowser.NewWindow += new System.ComponentModel.CancelEventHandler(NewWindow);
 			_int = checked(_int + 1);
 			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(MySettings.Default.home);
 			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ContextMenuStrip = ContextMenuStrip1;
@@ -121,6 +122,7 @@ namespace ValvaBex._0
 			TabControl1.SelectedTab.Controls.Add(wbBrowser);
 			wbBrowser.ProgressChanged += new System.Windows.Forms.WebBrowserProgressChangedEventHandler(Loading);
 			wbBrowser.DocumentCompleted += new System.Windows.Forms.WebBrowserDocumentCompletedEventHandler(Done);
+			wbBrowser.NewWindow += new System.ComponentModel.CancelEventHandler(NewWindow);
 			_int = checked(_int + 1);
 			ComboBox1.SelectAll();
 			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;

@@ -7,11 +7,12 @@ packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages:
 runner=$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
 web=$(mktemp -d)
 cp -r stubs/web/. "$web"
-python3 stubs/web-server.py 8431 "$web" &
+python3 stubs/web-server.py 8431 "$web" 2>/dev/null &
 trap "kill $!" EXIT
-export HOME=$(mktemp -d) STUB_WEB=$web MONO_BROWSER_ENGINE=webkit MONO_PATH=$PWD/stubs/mono-webkit/bin MONO_IOMAP=all
+export HOME=$(mktemp -d) STUB_WEB=$web MONO_BROWSER_ENGINE=webkit MONO_PATH=$PWD/stubs/mono-webkit/bin
 export http_proxy=http://127.0.0.1:8431 no_proxy=127.0.0.1,localhost
-cd "$HOME"
+status=0
 for tests in ${TESTS:-001_ValvaBex0/tests/bin/Debug/net48/ValvaBex0.Tests.dll 002_ValvaBex1/tests/bin/Debug/net48/ValvaBex1.Tests.dll}; do
-	xvfb-run -a mono "$runner" "$OLDPWD/$tests" -noappdomain
+	xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" "$tests" -noappdomain || status=1
 done
+exit $status

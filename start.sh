@@ -3,6 +3,7 @@
 # stand-ins of stubs/: the page engine, and the update host's server as the web proxy.
 set -e
 cd "$(dirname "$0")"
+[ -n "$DISPLAY" ] || exec xvfb-run -a -s "-screen 0 1024x768x24" bash start.sh "$@"
 dotnet build ValvaBex.slnx -v q -nologo
 python3 stubs/web-server.py 8431 2>/dev/null &
 trap "kill $!" EXIT
@@ -12,8 +13,4 @@ program=001_ValvaBex0/src/bin/Debug/net48/ValvaBex0.exe
 if [ "$1" = example ]; then
 	program=002_ValvaBex1/example/bin/Debug/net48/ValvaBex1.Example.exe
 fi
-if [ -n "$DISPLAY" ]; then
-	mono "$program"
-else
-	xvfb-run -a -s "-screen 0 1024x768x24" mono "$program"
-fi
+mono "$program"

@@ -238,6 +238,15 @@ namespace ValvaBex._0.Tests
 		}
 
 		[Fact]
+		public void PrintPageShowsThePrintDialogFirst()
+		{
+			Ui.Run(() => {
+				Form1 form = Open();
+				Assert.Equal("Print", Ui.Answer(DialogResult.Cancel, form.Button15.PerformClick));
+			});
+		}
+
+		[Fact]
 		public void ClosingAsksWhenTwoTabsAreOpenAndSavesTheSettings()
 		{
 			Ui.Run(() => {

@@ -104,16 +104,17 @@ namespace ValvaBex._0.Tests
 			}
 		}
 
-		/// <summary>Runs the action and answers the message box it shows; returns the box's text.</summary>
+		/// <summary>Runs the action and answers the dialog it shows; returns a message box's text or another dialog's title.</summary>
 		public static string Answer(DialogResult answer, Action action)
 		{
 			string text = null;
 			using (var timer = new System.Windows.Forms.Timer { Interval = 50 }) {
 				timer.Tick += delegate {
-					Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(form => form.GetType().Name == "MessageBoxForm");
+					Form box = Application.OpenForms.Cast<Form>().FirstOrDefault(form => form.Modal);
 					if (box != null) {
 						timer.Stop();
-						text = (string)box.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance).GetValue(box);
+						FieldInfo message = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic | BindingFlags.Instance);
+						text = message != null ? (string)message.GetValue(box) : box.Text;
 						box.DialogResult = answer;
 					}
 				};

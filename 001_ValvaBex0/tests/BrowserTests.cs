@@ -53,7 +53,7 @@ namespace ValvaBex._0.Tests
 				MySettings.Default.Save();
 				MySettings.Default.Reload();
 				Form1 form = Open();
-				Assert.Equal(1, form.TabControl1.TabPages.Count);
+				Assert.Single(form.TabControl1.TabPages);
 				Assert.Equal(Ui.Site + "home", form.ComboBox1.Text);
 				Assert.False(form.TextBox1.Visible);
 				Assert.False(form.Button11.Visible);
@@ -160,7 +160,7 @@ namespace ValvaBex._0.Tests
 				form.Button7.PerformClick();
 				form.DeleteTabToolStripMenuItem.PerformClick();
 				form.Button7.PerformClick();
-				Assert.Equal(1, form.TabControl1.TabPages.Count);
+				Assert.Single(form.TabControl1.TabPages);
 				form.Button6.PerformClick();
 				Assert.Equal(1, form.TabControl1.SelectedIndex);
 			});

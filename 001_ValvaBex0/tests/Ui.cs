@@ -31,7 +31,6 @@ namespace ValvaBex._0.Tests
 			var ready = new ManualResetEventSlim();
 			var thread = new Thread(() => {
 				control = new Control();
-				control.CreateControl();
 				IntPtr handle = control.Handle;
 				ready.Set();
 				Application.Run();

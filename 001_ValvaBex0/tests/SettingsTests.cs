@@ -1,4 +1,6 @@
+using System;
 using System.Drawing;
+using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 using ValvaBex._0.My;
@@ -87,6 +89,22 @@ namespace ValvaBex._0.Tests
 				form = Restart();
 				Assert.Equal(new[] { false, true, false }, new[] { form.Button12.Visible, form.Button13.Visible, form.Button14.Visible });
 				Assert.True(Open().RadioButton2.Checked);
+			});
+		}
+
+		[Fact]
+		public void ClosingWithTheSettingsUntouchedGivesTheDefaultBrowserNextTime()
+		{
+			Ui.Run(() => {
+				string folder = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData);
+				foreach (FileInfo file in Directory.CreateDirectory(folder).GetFiles("user.config", SearchOption.AllDirectories).Where(file => file.FullName.Contains(AppDomain.CurrentDomain.FriendlyName + "_")))
+					file.Delete();
+				MySettings.Default.Reload();
+				MyProject.Forms.Form1.Show();
+				MyProject.Forms.Form1.Close();
+				Form1 form = Restart();
+				Assert.True(form.TextBox1.Visible && form.Button11.Visible && form.Button12.Visible);
+				Assert.Equal(Color.Gray, form.Panel1.BackColor);
 			});
 		}
 

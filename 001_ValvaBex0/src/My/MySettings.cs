@@ -15,6 +15,14 @@ namespace ValvaBex._0.My {
             }
         }
         
+        // Mono saves a value that was only read, never set, as empty text, so each is set to itself first.
+        protected override void OnSettingsSaving(object sender, System.ComponentModel.CancelEventArgs e) {
+            foreach (System.Configuration.SettingsPropertyValue value in this.PropertyValues) {
+                value.PropertyValue = value.PropertyValue;
+            }
+            base.OnSettingsSaving(sender, e);
+        }
+        
         [System.Configuration.UserScopedSettingAttribute()]
         [System.Configuration.DefaultSettingValueAttribute("about:blank")]
         public string home {

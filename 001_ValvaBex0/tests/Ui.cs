@@ -39,6 +39,15 @@ namespace ValvaBex._0.Tests
 			thread.IsBackground = true;
 			thread.Start();
 			ready.Wait();
+			// Ends the window thread before the runner exits, so that Mono doesn't abort it in the middle of painting.
+			AppDomain.CurrentDomain.ProcessExit += delegate {
+				control.Invoke((MethodInvoker)delegate {
+					foreach (Form form in Application.OpenForms.Cast<Form>().ToArray())
+						form.Dispose();
+					Application.ExitThread();
+				});
+				thread.Join();
+			};
 			return control;
 		}
 

@@ -19,6 +19,16 @@ Friend Module Ui
         thread.IsBackground = True
         thread.Start()
         ready.Wait()
+        ' Ends the window thread before the runner exits, so that Mono doesn't abort it in the middle of painting.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            window.Invoke(New MethodInvoker(Sub()
+                                                                                                For Each openForm As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                                                                    openForm.Dispose()
+                                                                                                Next
+                                                                                                Application.ExitThread()
+                                                                                            End Sub))
+                                                            thread.Join()
+                                                        End Sub
         Return window
     End Function
 

@@ -282,9 +282,14 @@ Public Class Settings
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' Downloads the published version text to a fixed path. The first line of that file
-        ' replaces Form1.Label1's text.
-        My.Computer.Network.DownloadFile("http://updates.example/resources/UBVer.txt", "C:\ProgramData\version.txt")
+        ' Downloads the published version text to a fixed path, over a file that an earlier check
+        ' left there. The first line of that file replaces Form1.Label1's text.
+        Try
+            My.Computer.Network.DownloadFile("http://updates.example/resources/UBVer.txt", "C:\ProgramData\version.txt", "", "", False, 100000, True)
+        Catch ex As Net.WebException
+            MsgBox("Unable to check for updates: " & ex.Message)
+            Exit Sub
+        End Try
         If File.Exists("C:\ProgramData\version.txt") Then
             Using reader As IO.TextReader = New IO.StreamReader("C:\ProgramData\version.txt")
                 Form1.Label1.Text = reader.ReadLine()

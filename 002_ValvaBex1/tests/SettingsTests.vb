@@ -99,12 +99,24 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub CheckingForUpdatesWithTheCurrentVersionSaysSo()
+        File.WriteAllText(Version, "4.0" & vbLf)
         Ui.Run(Sub()
                    Dim window As Settings = Open()
                    Assert.Equal("No updates available", Answer(DialogResult.OK, AddressOf window.Button4.PerformClick))
                    Assert.Equal("4.1", Form1.Label1.Text)
                    Assert.False(File.Exists(Version))
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CheckingForUpdatesWithoutTheUpdateServerSaysSo()
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+        Try
+            Ui.Run(Sub() Assert.StartsWith("Unable to check for updates", Answer(DialogResult.OK, AddressOf Open().Button4.PerformClick)))
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
     End Sub
 
     <Fact>

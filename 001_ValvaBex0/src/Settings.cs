@@ -82,13 +82,11 @@ namespace ValvaBex._0 {
             this.RadioButton1.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visbl1);
             this.RadioButton2.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visbl2);
             this.RadioButton3.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visbl3);
-            // These lines run after the radio handlers above, so Form1's Button12..14 visibility
-            // ends up following visbl1..3, not the radio choice. For example, with the search
-            // gadget on and Bing chosen, all three flags are "True", so all three buttons end up
-            // visible.
-            ValvaBex._0.My.MyProject.Forms.Form1.Button12.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visbl1);
-            ValvaBex._0.My.MyProject.Forms.Form1.Button13.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visbl2);
-            ValvaBex._0.My.MyProject.Forms.Form1.Button14.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visbl3);
+            // These lines run after the radio handlers above and show on Form1 the engine buttons
+            // that visible1..3 keep, as Form1_Load does.
+            ValvaBex._0.My.MyProject.Forms.Form1.Button12.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visible1);
+            ValvaBex._0.My.MyProject.Forms.Form1.Button13.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visible2);
+            ValvaBex._0.My.MyProject.Forms.Form1.Button14.Visible = Conversions.ToBoolean(ValvaBex._0.My.MySettingsProperty.Settings.visible3);
             // This only fills the box; "home" changes only through Button2.
             this.TextBox1.Text = ValvaBex._0.My.MySettingsProperty.Settings.home;
         }
@@ -266,9 +264,9 @@ namespace ValvaBex._0 {
                 ValvaBex._0.My.MyProject.Forms.Form1.Button14.Show();
                 ValvaBex._0.My.MyProject.Forms.Form1.ComboBox2.Show();
                 ValvaBex._0.My.MySettingsProperty.Settings.ckbx3 = Conversions.ToString(true);
-                // visbl1..3 are what Settings_Load uses to restore radio and Form1 button
-                // visibility. They are all set together, so turning the gadget on shows all three
-                // engine buttons until a radio button is clicked.
+                // visbl1..3 are what Settings_Load uses to restore the radio buttons' visibility.
+                // They are all set together, and turning the gadget on shows all three engine
+                // buttons until a radio button is clicked.
                 ValvaBex._0.My.MySettingsProperty.Settings.visbl1 = Conversions.ToString(true);
                 ValvaBex._0.My.MySettingsProperty.Settings.visbl2 = Conversions.ToString(true);
                 ValvaBex._0.My.MySettingsProperty.Settings.visbl3 = Conversions.ToString(true);

@@ -89,6 +89,7 @@ namespace ValvaBex._0.Tests
 				form = Restart();
 				Assert.Equal(new[] { false, true, false }, new[] { form.Button12.Visible, form.Button13.Visible, form.Button14.Visible });
 				Assert.True(Open().RadioButton2.Checked);
+				Assert.Equal(new[] { false, true, false }, new[] { form.Button12.Visible, form.Button13.Visible, form.Button14.Visible });
 			});
 		}
 

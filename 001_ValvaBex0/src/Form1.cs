@@ -21,15 +21,15 @@ namespace ValvaBex._0
 		{
 			System.Windows.Forms.HtmlElement element = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Document.ActiveElement;
 			string URL = element.GetAttribute("href");
-			System.Windows.Forms.WebBrowser browser = new System.Windows.Forms.WebBrowser();
-			browser.Show();
+			Button6_Click(sender, e);
+			System.Windows.Forms.WebBrowser browser = (System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0];
 			browser.Navigate(URL);
 			e.Cancel = true;
 		}
 
 		public void Done(object sender, System.Windows.Forms.WebBrowserDocumentCompletedEventArgs e)
 		{
-			TabControl1.SelectedTab.Text = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
+			((System.Windows.Forms.Control)sender).Parent.Text = ((System.Windows.Forms.WebBrowser)sender).DocumentTitle;
 			this.Text = "Dorlavio Browser 4.0 - " + ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
 			ComboBox1.Text = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Url.ToString();
 			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
@@ -133,7 +133,9 @@ namespace ValvaBex._0
 			Microsoft.VisualBasic.Devices.Audio snd = new Microsoft.VisualBasic.Devices.Audio();
 			//**************Close Tab*************
 			if (TabControl1.TabPages.Count != 1) {
+				System.Windows.Forms.TabPage closed = TabControl1.SelectedTab;
 				TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex);
+				closed.Dispose();
 				snd.Stop();
 				TabControl1.SelectTab(checked(TabControl1.TabPages.Count - 1));
 				_int = checked(_int - 1);
@@ -200,7 +202,7 @@ namespace ValvaBex._0
 		private void ComboBox1_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
 			//************Combobox1 Selected*************
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Url.ToString();
+			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
 		}
 
 		public void Button12_Click(object sender, System.EventArgs e)
@@ -267,7 +269,7 @@ namespace ValvaBex._0
 				tab_rect = new System.Drawing.Rectangle(0 - tab_rect.Height / 2, 0 - tab_rect.Width / 2, tab_rect.Height, tab_rect.Width);
 			}
 
-			System.Drawing.Rectangle r = TabControl1.GetTabRect(e.Index);
+			System.Drawing.Rectangle r = tab_rect;
 			System.Drawing.RectangleF tabTextArea = new System.Drawing.RectangleF(r.Left + 3, r.Y + 3, r.Width - 12, r.Height - 6);
 
 			System.Drawing.StringFormat sf = new System.Drawing.StringFormat();
@@ -284,6 +286,8 @@ namespace ValvaBex._0
 			e.Graphics.ResetTransform();
 			text_brush.Dispose();
 			forecolor.Dispose();
+			thefont.Dispose();
+			sf.Dispose();
 		}
 	}
 }

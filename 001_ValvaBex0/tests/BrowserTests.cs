@@ -77,6 +77,25 @@ namespace ValvaBex._0.Tests
 				Load(form, () => Ui.Raise(form.ComboBox1, "OnKeyDown", new KeyEventArgs(Keys.Return)));
 				Assert.Equal(Ui.Site + "two", form.ComboBox1.Text);
 				Assert.Equal(new[] { Ui.Site + "one", Ui.Site + "two" }, History());
+				form.ComboBox1.Items.Add(Ui.Site + "three");
+				Load(form, () => form.ComboBox1.SelectedIndex = 0);
+				Assert.Equal(Ui.Site + "three", Page(form).Url.ToString());
+			});
+		}
+
+		[Fact]
+		public void APageThatFinishesInABackgroundTabTitlesThatTabAndLeavesTheShownOne()
+		{
+			Ui.Run(() => {
+				Form1 form = Open();
+				form.Button6.PerformClick();
+				WebBrowser page = Page(form);
+				Load(form, () => {
+					page.Navigate(Ui.Site + "one");
+					form.TabControl1.SelectedIndex = 0;
+				});
+				Assert.Equal(page.DocumentTitle, form.TabControl1.TabPages[1].Text);
+				Assert.Equal("about:blank", form.ComboBox1.Text);
 			});
 		}
 
@@ -157,7 +176,9 @@ namespace ValvaBex._0.Tests
 				Assert.Equal(3, form.TabControl1.TabPages.Count);
 				Assert.Equal(2, form.TabControl1.SelectedIndex);
 				Assert.IsType<WebBrowser>(form.TabControl1.TabPages[2].Controls[0]);
+				Control closed = form.TabControl1.SelectedTab.Controls[0];
 				form.Button7.PerformClick();
+				Assert.True(closed.IsDisposed);
 				form.DeleteTabToolStripMenuItem.PerformClick();
 				form.Button7.PerformClick();
 				Assert.Single(form.TabControl1.TabPages);

@@ -30,8 +30,10 @@ namespace ValvaBex._0
 		public void Done(object sender, System.Windows.Forms.WebBrowserDocumentCompletedEventArgs e)
 		{
 			((System.Windows.Forms.Control)sender).Parent.Text = ((System.Windows.Forms.WebBrowser)sender).DocumentTitle;
-			this.Text = "Dorlavio Browser 4.0 - " + ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
-			ComboBox1.Text = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Url.ToString();
+			if (sender == TabControl1.SelectedTab.Controls[0]) {
+				this.Text = "Dorlavio Browser 4.0 - " + ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
+				ComboBox1.Text = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Url.ToString();
+			}
 			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
 		}
 

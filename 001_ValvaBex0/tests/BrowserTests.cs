@@ -88,13 +88,18 @@ namespace ValvaBex._0.Tests
 		{
 			Ui.Run(() => {
 				Form1 form = Open();
-				form.Button6.PerformClick();
-				WebBrowser page = Page(form);
+				WebBrowser first = Page(form);
 				Load(form, () => {
-					page.Navigate(Ui.Site + "one");
+					first.Navigate(Ui.Site + "one");
+					form.Button6.PerformClick();
+				});
+				Assert.Equal("Blank", form.TabControl1.TabPages[1].Text);
+				WebBrowser second = Page(form);
+				Load(form, () => {
+					second.Navigate(Ui.Site + "two");
 					form.TabControl1.SelectedIndex = 0;
 				});
-				Assert.Equal(page.DocumentTitle, form.TabControl1.TabPages[1].Text);
+				Assert.Equal(second.DocumentTitle, form.TabControl1.TabPages[1].Text);
 				Assert.Equal("about:blank", form.ComboBox1.Text);
 			});
 		}

@@ -3,7 +3,7 @@
 # stand-ins of stubs/: the page engine, and the update host's server as the web proxy.
 set -e
 cd "$(dirname "$0")"
-[ -n "$DISPLAY" ] || exec xvfb-run -a -s "-screen 0 1024x768x24" bash start.sh "$@"
+[ -n "$DISPLAY" ] || exec xvfb-run -a -s "-screen 0 1024x768x24 -noreset" bash start.sh "$@"
 dotnet build ValvaBex.slnx -v q -nologo
 python3 stubs/web-server.py 8431 2>/dev/null &
 trap "kill $!" EXIT

@@ -3,7 +3,7 @@
 # the stand-ins of stubs/.
 set -e
 cd "$(dirname "$0")"
-[ -n "$DISPLAY" ] || exec xvfb-run -a -s "-screen 0 1024x768x24" bash test.sh
+[ -n "$DISPLAY" ] || exec xvfb-run -a -s "-screen 0 1024x768x24 -noreset" bash test.sh
 dotnet build ValvaBex.slnx
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 runner=$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe

@@ -19,10 +19,10 @@ namespace ValvaBex._0
 		
 		private void NewWindow(object sender, System.ComponentModel.CancelEventArgs e)
 		{
-			System.Windows.Forms.HtmlElement element = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Document.ActiveElement;
+			System.Windows.Forms.HtmlElement element = ((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Document.ActiveElement;
 			string URL = element.GetAttribute("href");
 			Button6_Click(sender, e);
-			System.Windows.Forms.WebBrowser browser = (System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0];
+			System.Windows.Forms.WebBrowser browser = (System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0];
 			browser.Navigate(URL);
 			e.Cancel = true;
 		}
@@ -31,17 +31,17 @@ namespace ValvaBex._0
 		{
 			((System.Windows.Forms.Control)sender).Parent.Text = ((System.Windows.Forms.WebBrowser)sender).DocumentTitle;
 			if (sender == TabControl1.SelectedTab.Controls[0]) {
-				this.Text = "Dorlavio Browser 4.0 - " + ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
-				ComboBox1.Text = ((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Url.ToString();
+				this.Text = "Dorlavio Browser 4.0 - " + ((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
+				ComboBox1.Text = ((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Url.ToString();
 			}
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
 		}
 
 		public void Loading(object sender, System.Windows.Forms.WebBrowserProgressChangedEventArgs e)
 		{
 			ProgressBar1.Maximum = checked((int)e.MaximumProgress);
 			ProgressBar1.Value = checked((int)Math.Max(0L, Math.Min(e.CurrentProgress, e.MaximumProgress)));
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
 		}
 
 		private void Timer1_Tick(object sender, System.EventArgs e)
@@ -87,8 +87,8 @@ namespace ValvaBex._0
 			wbBrowser.DocumentCompleted += new System.Windows.Forms.WebBrowserDocumentCompletedEventHandler(Done);
 			wbBrowser.NewWindow += new System.ComponentModel.CancelEventHandler(NewWindow);
 			_int = checked(_int + 1);
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(MySettings.Default.home);
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ContextMenuStrip = ContextMenuStrip1;
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate(MySettings.Default.home);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ContextMenuStrip = ContextMenuStrip1;
 			TextBox1.Visible = Conversions.ToBoolean(MySettings.Default.ckbx1);
 			Button11.Visible = Conversions.ToBoolean(MySettings.Default.ckbx2);
 			ComboBox2.Visible = Conversions.ToBoolean(MySettings.Default.ckbx3);
@@ -101,7 +101,7 @@ namespace ValvaBex._0
 			Button12.Visible = Conversions.ToBoolean(MySettings.Default.visible1);
 			Button13.Visible = Conversions.ToBoolean(MySettings.Default.visible2);
 			Button14.Visible = Conversions.ToBoolean(MySettings.Default.visible3);
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
 			Panel1.BackColor = MySettings.Default.brwsrbg;
 			Button1.BackColor = MySettings.Default.brwsrbg;
 			Button2.BackColor = MySettings.Default.brwsrbg;
@@ -127,7 +127,7 @@ namespace ValvaBex._0
 			wbBrowser.NewWindow += new System.ComponentModel.CancelEventHandler(NewWindow);
 			_int = checked(_int + 1);
 			ComboBox1.SelectAll();
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
 		}
 
 		private void Button7_Click(object sender, System.EventArgs e)
@@ -147,95 +147,95 @@ namespace ValvaBex._0
 		private void Button1_Click(object sender, System.EventArgs e)
 		{
 			//**************Back****************
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).GoBack();
-			MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).GoBack();
+			MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
 		}
 
 		private void Button2_Click(object sender, System.EventArgs e)
 		{
 			//**************Forward***************
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).GoForward();
-			MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).GoForward();
+			MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
 		}
 
 		private void Button3_Click(object sender, System.EventArgs e)
 		{
 			//*************Stop*************
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Stop();
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Stop();
 		}
 
 		private void Button5_Click(object sender, System.EventArgs e)
 		{
 			//*************Refresh*************
-			MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Refresh();
+			MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Refresh();
 		}
 
 		private void Button9_Click(object sender, System.EventArgs e)
 		{
 			//***********Home**********
-			MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(MySettings.Default.home);
+			MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate(MySettings.Default.home);
 		}
 
 		private void Button4_Click(object sender, System.EventArgs e)
 		{
 			//***********Go***********
-			MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
+			MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
 		}
 
 		private void ComboBox1_KeyDown(object sender, System.Windows.Forms.KeyEventArgs e)
 		{
 			//***********Use Keyboard************
 			if (e.KeyCode == Keys.Return) {
-				MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
-				((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
+				MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
+				((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
 			}
 			if (e.KeyCode == Keys.Escape) {
-				((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Stop();
+				((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Stop();
 			}
 			if (e.KeyCode == Keys.F5) {
-				MyProject.Forms.History.ListBox1.Items.Add((object)ComboBox1.Text);
-				((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Refresh();
+				MyProject.Forms.History.ListBox1.Items.Add(ComboBox1.Text);
+				((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Refresh();
 			}
 		}
 
 		private void ComboBox1_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
 			//************Combobox1 Selected*************
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate(ComboBox1.Text);
 		}
 
 		public void Button12_Click(object sender, System.EventArgs e)
 		{
 			//************Google It!***********
-			ComboBox2.Items.Add((object)ComboBox2.Text);
-			MyProject.Forms.History.ListBox1.Items.Add((object)("http://www.google.com/#sclient=psy&hl=en&site=&source=hp&q=" + Uri.EscapeDataString(ComboBox2.Text)));
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate("http://www.google.com/#sclient=psy&hl=en&site=&source=hp&q=" + Uri.EscapeDataString(ComboBox2.Text));
+			ComboBox2.Items.Add(ComboBox2.Text);
+			MyProject.Forms.History.ListBox1.Items.Add("http://www.google.com/#sclient=psy&hl=en&site=&source=hp&q=" + Uri.EscapeDataString(ComboBox2.Text));
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate("http://www.google.com/#sclient=psy&hl=en&site=&source=hp&q=" + Uri.EscapeDataString(ComboBox2.Text));
 		}
 
 		private void Button14_Click(object sender, System.EventArgs e)
 		{
 			//************Bing It!********************
-			ComboBox2.Items.Add((object)ComboBox2.Text);
-			MyProject.Forms.History.ListBox1.Items.Add((object)("http://www.bing.com/search?q=" + Uri.EscapeDataString(ComboBox2.Text)));
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate("http://www.bing.com/search?q=" + Uri.EscapeDataString(ComboBox2.Text));
+			ComboBox2.Items.Add(ComboBox2.Text);
+			MyProject.Forms.History.ListBox1.Items.Add("http://www.bing.com/search?q=" + Uri.EscapeDataString(ComboBox2.Text));
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate("http://www.bing.com/search?q=" + Uri.EscapeDataString(ComboBox2.Text));
 		}
 
 		private void Button13_Click(object sender, System.EventArgs e)
 		{
 			//**********Youtube It!**********
-			ComboBox2.Items.Add((object)ComboBox2.Text);
-			MyProject.Forms.History.ListBox1.Items.Add((object)("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(ComboBox2.Text)));
-			((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Navigate("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(ComboBox2.Text));
+			ComboBox2.Items.Add(ComboBox2.Text);
+			MyProject.Forms.History.ListBox1.Items.Add("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(ComboBox2.Text));
+			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(ComboBox2.Text));
 		}
 
 		private void Button15_Click(object sender, System.EventArgs e)
 		{
 			//************Print Page**************
 			if (PrintDialog1.ShowDialog() == DialogResult.OK) {
-				((System.Windows.Forms.WebBrowser)(object)TabControl1.SelectedTab.Controls[0]).Print();
+				((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Print();
 			}
 		}
 		public Form1() : base() {

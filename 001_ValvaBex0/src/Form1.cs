@@ -13,7 +13,7 @@ namespace ValvaBex._0
 	public partial class Form1 : System.Windows.Forms.Form {
 		private System.IO.StreamReader R;
 		private System.IO.StreamWriter W;
-		private int _int;
+		private int tabCount;
 		private int m_Xwid;
 		private const int TAB_MARGIN = 3;
 		
@@ -86,7 +86,7 @@ namespace ValvaBex._0
 			wbBrowser.ProgressChanged += new System.Windows.Forms.WebBrowserProgressChangedEventHandler(Loading);
 			wbBrowser.DocumentCompleted += new System.Windows.Forms.WebBrowserDocumentCompletedEventHandler(Done);
 			wbBrowser.NewWindow += new System.ComponentModel.CancelEventHandler(NewWindow);
-			_int = checked(_int + 1);
+			tabCount = checked(tabCount + 1);
 			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).Navigate(MySettings.Default.home);
 			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ContextMenuStrip = ContextMenuStrip1;
 			TextBox1.Visible = Conversions.ToBoolean(MySettings.Default.ckbx1);
@@ -118,14 +118,14 @@ namespace ValvaBex._0
 			System.Windows.Forms.WebBrowser wbBrowser = new System.Windows.Forms.WebBrowser();
 			TabControl1.TabPages.Add("Blank");
 			ComboBox1.Text = "about:blank";
-			TabControl1.SelectTab(_int);
+			TabControl1.SelectTab(tabCount);
 			wbBrowser.Name = "Dorlavio Browser";
 			wbBrowser.Dock = System.Windows.Forms.DockStyle.Fill;
 			TabControl1.SelectedTab.Controls.Add(wbBrowser);
 			wbBrowser.ProgressChanged += new System.Windows.Forms.WebBrowserProgressChangedEventHandler(Loading);
 			wbBrowser.DocumentCompleted += new System.Windows.Forms.WebBrowserDocumentCompletedEventHandler(Done);
 			wbBrowser.NewWindow += new System.ComponentModel.CancelEventHandler(NewWindow);
-			_int = checked(_int + 1);
+			tabCount = checked(tabCount + 1);
 			ComboBox1.SelectAll();
 			((System.Windows.Forms.WebBrowser)TabControl1.SelectedTab.Controls[0]).ScriptErrorsSuppressed = true;
 		}
@@ -140,7 +140,7 @@ namespace ValvaBex._0
 				closed.Dispose();
 				snd.Stop();
 				TabControl1.SelectTab(checked(TabControl1.TabPages.Count - 1));
-				_int = checked(_int - 1);
+				tabCount = checked(tabCount - 1);
 			}
 		}
 
@@ -241,7 +241,7 @@ namespace ValvaBex._0
 		public Form1() : base() {
 			this.FormClosing += new System.Windows.Forms.FormClosingEventHandler(this.Form1_FormClosing);
 			this.Load += new System.EventHandler(this.Form1_Load);
-			_int = 0;
+			tabCount = 0;
 			m_Xwid = 8;
 			InitializeComponent();
 		}

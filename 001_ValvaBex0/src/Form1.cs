@@ -249,7 +249,6 @@ namespace ValvaBex._0
 		private void TabControl1_DrawItem(object sender, System.Windows.Forms.DrawItemEventArgs e)
 		{
 			//***************Tab Style************
-			System.Windows.Forms.TabPage thisTab = TabControl1.TabPages[e.Index];
 			System.Drawing.SolidBrush text_brush;
 			System.Drawing.Rectangle tab_rect = TabControl1.GetTabRect(e.Index);
 			text_brush = new System.Drawing.SolidBrush(System.Drawing.Color.Black);
@@ -271,8 +270,7 @@ namespace ValvaBex._0
 				tab_rect = new System.Drawing.Rectangle(0 - tab_rect.Height / 2, 0 - tab_rect.Width / 2, tab_rect.Height, tab_rect.Width);
 			}
 
-			System.Drawing.Rectangle r = tab_rect;
-			System.Drawing.RectangleF tabTextArea = new System.Drawing.RectangleF(r.Left + 3, r.Y + 3, r.Width - 12, r.Height - 6);
+			System.Drawing.RectangleF tabTextArea = new System.Drawing.RectangleF(tab_rect.Left + TAB_MARGIN, tab_rect.Y + TAB_MARGIN, tab_rect.Width - 12, tab_rect.Height - 6);
 
 			System.Drawing.StringFormat sf = new System.Drawing.StringFormat();
 			e.Graphics.DrawImage(ValvaBex._0.My.Resources.Resources.tab, tab_rect);
@@ -280,14 +278,10 @@ namespace ValvaBex._0
 			sf.Alignment = System.Drawing.StringAlignment.Center;
 			sf.LineAlignment = System.Drawing.StringAlignment.Center;
 
-
-			System.Drawing.SolidBrush forecolor = new System.Drawing.SolidBrush(System.Drawing.Color.Black);
-
 			e.Graphics.DrawString(TabControl1.TabPages[e.Index].Text, thefont, text_brush, tabTextArea, sf);
 
 			e.Graphics.ResetTransform();
 			text_brush.Dispose();
-			forecolor.Dispose();
 			thefont.Dispose();
 			sf.Dispose();
 		}

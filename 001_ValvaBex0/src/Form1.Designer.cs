@@ -36,7 +36,7 @@ namespace ValvaBex._0
 			var resources = new System.ComponentModel.ComponentResourceManager(typeof(Form1));
 			this.TabControl1 = new System.Windows.Forms.TabControl();
 			this.ContextMenuStrip1 = new System.Windows.Forms.ContextMenuStrip(this.components);
-			this.OpenLinkInNewTabToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
+			this.AddTabToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
 			this.DeleteTabToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
 			this.Timer1 = new System.Windows.Forms.Timer(this.components);
 			this.BackgroundWorker1 = new System.ComponentModel.BackgroundWorker();
@@ -74,12 +74,12 @@ namespace ValvaBex._0
 			this.TabControl1.SelectedIndex = 0;
 			this.TabControl1.Size = new System.Drawing.Size(784, 418);
 			this.TabControl1.TabIndex = 6;
-			this.ContextMenuStrip1.Items.AddRange(new System.Windows.Forms.ToolStripItem[] { this.OpenLinkInNewTabToolStripMenuItem, this.DeleteTabToolStripMenuItem });
+			this.ContextMenuStrip1.Items.AddRange(new System.Windows.Forms.ToolStripItem[] { this.AddTabToolStripMenuItem, this.DeleteTabToolStripMenuItem });
 			this.ContextMenuStrip1.Name = "ContextMenuStrip1";
 			this.ContextMenuStrip1.Size = new System.Drawing.Size(131, 48);
-			this.OpenLinkInNewTabToolStripMenuItem.Name = "OpenLinkInNewTabToolStripMenuItem";
-			this.OpenLinkInNewTabToolStripMenuItem.Size = new System.Drawing.Size(130, 22);
-			this.OpenLinkInNewTabToolStripMenuItem.Text = "Add Tab";
+			this.AddTabToolStripMenuItem.Name = "AddTabToolStripMenuItem";
+			this.AddTabToolStripMenuItem.Size = new System.Drawing.Size(130, 22);
+			this.AddTabToolStripMenuItem.Text = "Add Tab";
 			this.DeleteTabToolStripMenuItem.Name = "DeleteTabToolStripMenuItem";
 			this.DeleteTabToolStripMenuItem.Size = new System.Drawing.Size(130, 22);
 			this.DeleteTabToolStripMenuItem.Text = "Delete Tab";
@@ -751,25 +751,25 @@ namespace ValvaBex._0
 		}
 		private System.Windows.Forms.ContextMenuStrip _ContextMenuStrip1;
 		
-		internal virtual System.Windows.Forms.ToolStripMenuItem OpenLinkInNewTabToolStripMenuItem {
+		internal virtual System.Windows.Forms.ToolStripMenuItem AddTabToolStripMenuItem {
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			get {
-				return _OpenLinkInNewTabToolStripMenuItem;
+				return _AddTabToolStripMenuItem;
 			}
 			
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set {
 				EventHandler EventHandler = new EventHandler(this.Button6_Click);
-				if (_OpenLinkInNewTabToolStripMenuItem != null) {
-					_OpenLinkInNewTabToolStripMenuItem.Click -= EventHandler;
+				if (_AddTabToolStripMenuItem != null) {
+					_AddTabToolStripMenuItem.Click -= EventHandler;
 				}
-				_OpenLinkInNewTabToolStripMenuItem = value;
-				if (_OpenLinkInNewTabToolStripMenuItem != null) {
-					_OpenLinkInNewTabToolStripMenuItem.Click += EventHandler;
+				_AddTabToolStripMenuItem = value;
+				if (_AddTabToolStripMenuItem != null) {
+					_AddTabToolStripMenuItem.Click += EventHandler;
 				}
 			}
 		}
-		private System.Windows.Forms.ToolStripMenuItem _OpenLinkInNewTabToolStripMenuItem;
+		private System.Windows.Forms.ToolStripMenuItem _AddTabToolStripMenuItem;
 		
 		internal virtual System.Windows.Forms.ToolStripMenuItem DeleteTabToolStripMenuItem {
 			[MethodImpl(MethodImplOptions.Synchronized)]

@@ -177,7 +177,7 @@ namespace ValvaBex._0.Tests
 			Ui.Run(() => {
 				Form1 form = Open();
 				form.Button6.PerformClick();
-				form.OpenLinkInNewTabToolStripMenuItem.PerformClick();
+				form.AddTabToolStripMenuItem.PerformClick();
 				Assert.Equal(3, form.TabControl1.TabPages.Count);
 				Assert.Equal(2, form.TabControl1.SelectedIndex);
 				Assert.IsType<WebBrowser>(form.TabControl1.TabPages[2].Controls[0]);

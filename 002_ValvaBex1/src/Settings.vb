@@ -216,7 +216,7 @@ Public Class Settings
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' The text is stored as typed. An empty box is accepted and saved as the homepage.
         My.Settings.home = TextBox1.Text
-        MsgBox("Homepage Changed.", 64, "New Homepage Set")
+        MsgBox("Homepage Changed.", MsgBoxStyle.Information, "New Homepage Set")
 
         My.Settings.Save()
     End Sub
@@ -305,12 +305,12 @@ Public Class Settings
         End If
 
 
-        Dim HalfLife As MsgBoxResult = MsgBox("There is a newer version available, would you like to visit the website to update?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Update Available")
+        Dim Result As MsgBoxResult = MsgBox("There is a newer version available, would you like to visit the website to update?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Update Available")
 
         ' The downloaded file is deleted on both paths, so the next check always compares against
         ' a fresh download.
         Kill("C:\ProgramData\version.txt")
-        If HalfLife = MsgBoxResult.Yes Then
+        If Result = MsgBoxResult.Yes Then
             System.Diagnostics.Process.Start("http://www.vendor.example/downloads.php")
         End If
     End Sub
